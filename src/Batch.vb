@@ -147,8 +147,8 @@ Module Batch
                 For j As Integer = 1 To MF.num_elems
                     If MF.bCheckBox.Checked Then
                         ' Example: background 10, factor 0.5 and reading 100 give a net element of
-                        ' 60.
-                        elements(j) = back(j - 1) + corr_fac(j - 1) * MF.batchInData.Item(j, i).Value
+                        ' 45.
+                        elements(j) = (MF.batchInData.Item(j, i).Value - back(j - 1)) * corr_fac(j - 1)
                     Else
                         elements(j) = MF.batchInData.Item(j, i).Value
                     End If

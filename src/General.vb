@@ -273,7 +273,7 @@ Module General
                 MF.DF.table(0, j).Value = "Linear beta"
                 MF.DF.table(1, j).Value = dose_pred(4)
             End If
-            i += 1
+            If MF.includeLinearBeta Then i += 1
             If MF.includeLinearNeut And MF.showVar(i) Then
                 j = MF.DF.table.Rows.Add
                 MF.DF.table(0, j).Value = "Linear neut"
@@ -424,10 +424,10 @@ Module General
 
         s = tr.ReadLine.Split(Chr(9))
         For i = 0 To 3
-            ' A value that is not a number keeps the existing choice. The first choice becomes the
-            ' shown default.
-            If IsNumeric(s(i)) Then
-                MF.d_choices(i) = s(i)
+            ' Field 0 is the label. A value that is not a number keeps the existing choice. The
+            ' first choice becomes the shown default.
+            If IsNumeric(s(i + 1)) Then
+                MF.d_choices(i) = s(i + 1)
             End If
         Next i
         MF.doubleOptionVal.Text = MF.d_choices(0)

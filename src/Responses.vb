@@ -47,7 +47,7 @@ Module Responses
             MF.cf.SetToString("1")
         End If
         MF.ResponsesResultsGroupBox.Visible = False
-        MF.shallowLabel.Text = "label12"
+        MF.shallowLabel.Text = "Label12"
         MF.DF.table.Rows.Clear()
     End Sub
 
