@@ -9,10 +9,10 @@ Module Authentication
     ''' the param file's first line, the rest of the file kept.
     ''' </summary>
     Public Sub CheckAuthentication()
-        Dim param As String = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location) & "\param"
+        Dim dir As String = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         Dim key As String = Nothing
-        If File.Exists(param) Then
-            Dim tr As New StreamReader(param)
+        If File.Exists(dir & "\param") Then
+            Dim tr As New StreamReader(dir & "\param")
             key = tr.ReadLine()
             tr.Close()
         End If
@@ -22,10 +22,7 @@ Module Authentication
             If LF.ShowDialog() <> DialogResult.OK Then End
             key = LF.key
             LF.Dispose()
-
-            Dim rest As String = ""
-            If File.Exists(param) Then rest = String.Join(vbNewLine, File.ReadAllLines(param).Skip(1))
-            File.WriteAllText(param, key & vbNewLine & rest)
+            General.WriteProductKey(dir, key)
 
             If Not KeyIsValid(key) Then MsgBox("The product key is not valid or has expired. Please contact Northwind Labs.")
         Loop

@@ -198,26 +198,32 @@ Module General
         LF.Cancel.Text = "Cancel"
         LF.ShowDialog()
 
+        If LF.DialogResult = DialogResult.OK Then
+            WriteProductKey(MF.dir, LF.key)
+        End If
+
+        LF.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Writes s as the first line of the param file in dir, in place of the old key, and keeps the
+    ''' rest as it is.
+    ''' </summary>
+    Public Sub WriteProductKey(ByVal dir As String, ByVal s As String)
         Dim s2 As String = ""
 
-        If File.Exists(MF.dir & "\param") Then
-            Dim tr As New StreamReader(MF.dir & "\param")
+        If File.Exists(dir & "\param") Then
+            Dim tr As New StreamReader(dir & "\param")
             ' Skips the old key.
             tr.ReadLine()
             s2 = tr.ReadToEnd()
             tr.Close()
         End If
 
-        If LF.DialogResult = DialogResult.OK Then
-            Dim s As String = LF.key
-
-            Dim tw As New StreamWriter(MF.dir & "\param")
-            tw.WriteLine(s)
-            tw.Write(s2)
-            tw.Close()
-        End If
-
-        LF.Dispose()
+        Dim tw As New StreamWriter(dir & "\param")
+        tw.WriteLine(s)
+        tw.Write(s2)
+        tw.Close()
     End Sub
 
     ''' <summary>
