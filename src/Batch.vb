@@ -48,8 +48,8 @@ Module Batch
             MsgBox("There's nothing to save.")
             Exit Sub
         End If
-        MF.outBatchFileDialog.ShowDialog()
-        ' Exits when no file name has been set.
+        ' Exits when the dialog is cancelled or no file name has been set.
+        If MF.outBatchFileDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If MF.outBatchFileDialog.FileName = String.Empty Then Exit Sub
         Dim output_file As New IO.StreamWriter(MF.outBatchFileDialog.FileName)
         For i As Integer = 0 To MF.batchOutData.Columns.Count - 1

@@ -59,9 +59,8 @@ Module Doses
         total_diss = 0
         total_neut = 0
         For i As Integer = 0 To MF.enteredNamesListBox.Items.Count - 1
-            ' FindString matches the first item starting with the name, ignoring case. It relies
-            ' on no earlier name beginning with this one.
-            index = MF.ElementListBox.FindString(MF.enteredNamesListBox.Items.Item(i))
+            ' Looks up by the whole name, so with duplicate names the first match is used.
+            index = MF.ElementListBox.Items.IndexOf(MF.enteredNamesListBox.Items.Item(i))
             numofuSv = Val(MF.enteredDosesListBox.Items(i))
             total_gamma += MF.elementList.elements(index).s * numofuSv
             total_neut += MF.elementList.elements(index).e * numofuSv

@@ -28,11 +28,16 @@ Public Class BatchTests
             MF.outBatchFileDialog.FileName = Dir & "/out.csv"
             Xdotool("search --onlyvisible --name ^StubAlg$ windowfocus")
             MF.batchOutData.Focus()
-            Answer(Sub() Xdotool("key ctrl+s"), Dismiss(FileDialog))
+            Answer(Sub() Xdotool("key ctrl+s"), Press("Save"))
             Dim lines() As String = File.ReadAllLines(Dir & "/out.csv")
             Assert.Equal("Comment,Net E1,Net E2,Net E3,Net E4,Shallow,Eye,Deep,Energy (keV),Guess,linear SDE,linear LDE,linear DDE,linear neut,", lines(0))
             Assert.StartsWith("r1,45,60,20,10,55,", lines(1))
             Assert.Equal("Output", MF.batchOutputLabel.Text)
+
+            ' A later save that is cancelled leaves the saved file as it was.
+            File.WriteAllText(Dir & "/out.csv", "kept")
+            Answer(Sub() MF.chooseOutFileButton.PerformClick(), Press("Cancel"))
+            Assert.Equal("kept", File.ReadAllText(Dir & "/out.csv"))
         End Using
     End Sub
 

@@ -24,15 +24,21 @@ Public Class DosesTests
     Public Sub ChangeLoadsAnotherResponseFileAndRefusesAMalformedOne()
         Using MF As MainForm = NewMainForm()
             MF.MainTabControl.SelectedTab = MF.DosesTab
-            File.WriteAllLines(Dir & "/Otherdat.csv", {"Other", "Am-241,1,0.5,0.2,0,0,0,0,0,1,1,1"})
+            File.WriteAllLines(Dir & "/Otherdat.csv", {"Other", "AM-241 old,1,1,1,0,0,0,0,0,9,9,9", "Am-241,1,0.5,0.2,0,0,0,0,0,1,1,1"})
             MF.responseFileDialog.FileName = Dir & "/Otherdat.csv"
             Answer(Sub() MF.changeResponseFileButton.PerformClick(), Dismiss(FileDialog))
-            Assert.Equal({"Am-241"}, MF.ElementListBox.Items.Cast(Of String).ToArray())
+            Assert.Equal({"AM-241 old", "Am-241"}, MF.ElementListBox.Items.Cast(Of String).ToArray())
+            ' The delivered dose takes the entered element's own coefficients, not those of an
+            ' earlier name that it begins.
+            MF.ElementListBox.SelectedIndex = 1
+            MF.amountToAddTextBox.Text = "10"
+            MF.addDoseButton.PerformClick()
+            Assert.Equal("10", MF.deliveredS.Text)
 
             File.WriteAllLines(Dir & "/Baddat.csv", {"Bad", "Am-241,1,0.5"})
             MF.responseFileDialog.FileName = Dir & "/Baddat.csv"
             Answer(Sub() MF.changeResponseFileButton.PerformClick(), Dismiss(FileDialog), Dismiss(MessageBox))
-            Assert.Equal({"Am-241"}, MF.ElementListBox.Items.Cast(Of String).ToArray())
+            Assert.Equal({"AM-241 old", "Am-241"}, MF.ElementListBox.Items.Cast(Of String).ToArray())
         End Using
     End Sub
 

@@ -61,6 +61,26 @@ Module Helpers
                    Return True
                End Function
     End Function
+    ''' <summary>
+    ''' A step that clicks a file dialog's button, such as "Save", as a user does: the file name
+    ''' set before it is taken.
+    ''' </summary>
+    Function Press(ByVal button As String) As Func(Of Form, Boolean)
+        Return Function(f)
+                   If f.GetType().Name <> FileDialog Then Return False
+                   Dim all As New List(Of Control)({f})
+                   Dim i As Integer = 0
+                   Do While i < all.Count
+                       If TypeOf all(i) Is Button AndAlso all(i).Text = button Then
+                           CType(all(i), Button).PerformClick()
+                           Return True
+                       End If
+                       all.AddRange(all(i).Controls.Cast(Of Control))
+                       i += 1
+                   Loop
+                   Return False
+               End Function
+    End Function
     Public ReadOnly MessageBox As String = "MessageBoxForm"
     Public ReadOnly FileDialog As String = "DialogForm"
 
