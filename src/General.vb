@@ -168,6 +168,7 @@ Module General
             ' Only fields 1 to num_elems are read.
             If elements.Length <> 12 Then
                 MsgBox("Response file not formatted correctly.")
+                tr.Close()
                 Return Nothing
             End If
 
@@ -450,6 +451,7 @@ Module General
             MF.linearCheckBox.Checked = False
             MF.linearCheckBox.Visible = False
         End If
+        tr.Close()
     End Sub
 
 End Module
