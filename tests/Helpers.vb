@@ -68,17 +68,10 @@ Module Helpers
     Function Press(ByVal button As String) As Func(Of Form, Boolean)
         Return Function(f)
                    If f.GetType().Name <> FileDialog Then Return False
-                   Dim all As New List(Of Control)({f})
-                   Dim i As Integer = 0
-                   Do While i < all.Count
-                       If TypeOf all(i) Is Button AndAlso all(i).Text = button Then
-                           CType(all(i), Button).PerformClick()
-                           Return True
-                       End If
-                       all.AddRange(all(i).Controls.Cast(Of Control))
-                       i += 1
-                   Loop
-                   Return False
+                   Dim pressed As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = button)
+                   If pressed Is Nothing Then Return False
+                   pressed.PerformClick()
+                   Return True
                End Function
     End Function
     Public ReadOnly MessageBox As String = "MessageBoxForm"
