@@ -46,9 +46,8 @@ Public Class ElementBoxClass
     End Function
 
     Public Sub KeyPress(ByVal sender As Object, ByVal e As KeyEventArgs)
-        ' 13 is the Enter key. Enter recalculates the active tab at once, without waiting for
-        ' Leave.
-        If e.KeyCode = 13 Then
+        ' Enter recalculates the active tab at once, without waiting for Leave.
+        If e.KeyCode = Keys.Enter Then
             If Not IsNumeric(sender.text) Then
                 sender.text = "0"
             End If

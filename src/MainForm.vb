@@ -9,7 +9,7 @@ Public Class MainForm
     Public calc_response As ElementBoxClass
     Public num_elems As Integer
     Public num_vars As Integer
-    Public u As SByte = "0"
+    Public u As SByte = 0
     ''' <summary>
     ''' The folder of the executing assembly, not the working directory. Response files and
     ''' documentation are looked up under it.
