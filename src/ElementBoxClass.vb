@@ -12,7 +12,7 @@ Public Class ElementBoxClass
         End Get
     End Property
 
-    Private ReadOnly HostForm As GroupBox
+    Private ReadOnly HostGroupBox As GroupBox
     Public MF As MainForm
 
     ''' <summary>
@@ -24,7 +24,7 @@ Public Class ElementBoxClass
         ' The box is added to the list first so that Count already includes it when Left and Tag
         ' are set.
         List.Add(NewTextBox)
-        HostForm.Controls.Add(NewTextBox)
+        HostGroupBox.Controls.Add(NewTextBox)
         NewTextBox.Width = 522 / num_elements
         NewTextBox.Top = 20
         NewTextBox.Left = 25 + (Count - 1) * 522 / num_elements
@@ -100,7 +100,7 @@ Public Class ElementBoxClass
     ''' </summary>
     Sub New(ByRef MF1 As MainForm, ByVal host As GroupBox, _
             ByVal num_elements As Integer, ByVal default_entry As Integer, ByVal isOnDosesTab As Boolean)
-        HostForm = host
+        HostGroupBox = host
         MF = MF1
         For i = 0 To num_elements - 1
             AddNewTextBox(num_elements, default_entry, isOnDosesTab)

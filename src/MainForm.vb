@@ -242,25 +242,25 @@ Public Class MainForm
     ''' This is bound to Click, not CheckedChanged. Clicking the button that is already selected
     ''' calls ChangeUnits again.
     ''' </summary>
-    Private Sub remButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles remButton.Click
+    Private Sub remButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles remButton.Click
 
         If remButton.Checked = True Then Call ChangeUnits("rem", Me, True)
 
     End Sub
 
-    Private Sub uSvButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles uSvButton.Click
+    Private Sub uSvButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles uSvButton.Click
 
         If uSvButton.Checked = True Then Call ChangeUnits("uSv", Me, True)
 
     End Sub
 
-    Private Sub SvButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SvButton.Click
+    Private Sub SvButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SvButton.Click
 
         If SvButton.Checked = True Then Call ChangeUnits("Sv", Me, True)
 
     End Sub
 
-    Private Sub mremButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mremButton.Click
+    Private Sub mremButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mremButton.Click
 
         If mremButton.Checked = True Then Call ChangeUnits("mrem", Me, True)
 

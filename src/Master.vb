@@ -62,14 +62,14 @@ Module Master
 
 
         'create main form
-        Dim DF_result As Integer
+        Dim MF_result As DialogResult
         ' The main form is rebuilt with the same algorithm for as long as it closes with Retry.
         Do
             Dim MF As New MainForm(alg)
             MF.ShowDialog()
-            DF_result = MF.DialogResult
+            MF_result = MF.DialogResult
             MF.Dispose()
-        Loop While DF_result = DialogResult.Retry
+        Loop While MF_result = DialogResult.Retry
     End Sub
 
 End Module
