@@ -14,15 +14,15 @@ Module Doses
     Public Sub Add(ByRef MF As MainForm)
         Dim inx As Integer = MF.ElementListBox.SelectedIndex
         If inx >= 0 Then
-            Dim numofuSv As Double = CDbl(MF.amountToAddTextBox.Text)
+            Dim amount As Double = CDbl(MF.amountToAddTextBox.Text)
             MF.enteredNamesListBox.Items.Add(MF.elementList.elements(inx).elementName)
-            MF.enteredDosesListBox.Items.Add(numofuSv)
+            MF.enteredDosesListBox.Items.Add(amount)
             For i As Integer = 0 To MF.num_elems - 1
                 ' Example with u = 0, amount 5 and el 1.2: the response rises by 6, rounded to 2
                 ' decimals. With u = -3 the amount is scaled by 1000 and rounded to 5 decimals.
-                MF.calc_response(i).Text = Math.Round(Val(MF.calc_response(i).Text) + numofuSv * 10 ^ (-MF.u) * MF.elementList.elements(inx).el(i + 1), 2 - MF.u)
+                MF.calc_response(i).Text = Math.Round(Val(MF.calc_response(i).Text) + amount * 10 ^ (-MF.u) * MF.elementList.elements(inx).el(i + 1), 2 - MF.u)
             Next
-            MF.totalDoseTextBox.Text = Val(MF.totalDoseTextBox.Text) + numofuSv
+            MF.totalDoseTextBox.Text = Val(MF.totalDoseTextBox.Text) + amount
         End If
         ' Both results are recomputed even when no element was selected.
         CalculateDeliveredDose(MF)
@@ -34,13 +34,13 @@ Module Doses
         If index1 >= 0 Then
             ' Looks up by name, so with duplicate names the first match is used.
             Dim index2 As Integer = MF.ElementListBox.Items.IndexOf(MF.enteredNamesListBox.Items.Item(index1))
-            Dim numofuSv As Double = Val(MF.enteredDosesListBox.Items(index1))
+            Dim amount As Double = Val(MF.enteredDosesListBox.Items(index1))
             MF.enteredDosesListBox.Items.RemoveAt(index1)
             MF.enteredNamesListBox.Items.RemoveAt(index1)
             For i As Integer = 0 To MF.num_elems - 1
-                MF.calc_response(i).Text = Math.Round(Val(MF.calc_response(i).Text) - numofuSv * 10 ^ (-MF.u) * MF.elementList.elements(index2).el(i + 1), 2 - MF.u)
+                MF.calc_response(i).Text = Math.Round(Val(MF.calc_response(i).Text) - amount * 10 ^ (-MF.u) * MF.elementList.elements(index2).el(i + 1), 2 - MF.u)
             Next
-            MF.totalDoseTextBox.Text = Val(MF.totalDoseTextBox.Text) - numofuSv
+            MF.totalDoseTextBox.Text = Val(MF.totalDoseTextBox.Text) - amount
         End If
         If MF.enteredDosesListBox.Items.Count = 0 Then
             ' Clearing when the list is empty keeps the percent differences from dividing by a
@@ -52,24 +52,24 @@ Module Doses
         End If
     End Sub
     Public Sub CalculateDeliveredDose(ByRef MF As MainForm)
-        Dim total_gamma, total_neut, total_diss As Double
-        Dim numofuSv As Double
+        Dim total_s, total_e, total_d As Double
+        Dim amount As Double
         Dim index As Integer
-        total_gamma = 0
-        total_diss = 0
-        total_neut = 0
+        total_s = 0
+        total_d = 0
+        total_e = 0
         For i As Integer = 0 To MF.enteredNamesListBox.Items.Count - 1
             ' Looks up by the whole name, so with duplicate names the first match is used.
             index = MF.ElementListBox.Items.IndexOf(MF.enteredNamesListBox.Items.Item(i))
-            numofuSv = Val(MF.enteredDosesListBox.Items(i))
-            total_gamma += MF.elementList.elements(index).s * numofuSv
-            total_neut += MF.elementList.elements(index).e * numofuSv
-            total_diss += MF.elementList.elements(index).d * numofuSv
+            amount = Val(MF.enteredDosesListBox.Items(i))
+            total_s += MF.elementList.elements(index).s * amount
+            total_e += MF.elementList.elements(index).e * amount
+            total_d += MF.elementList.elements(index).d * amount
         Next
         ' Decimals are max(-u, 0): u = -3 gives 3 decimals, u = 0 gives whole numbers.
-        MF.deliveredS.Text = Math.Round(total_gamma, Math.Max(-MF.u, 0))
-        MF.deliveredE.Text = Math.Round(total_neut, Math.Max(-MF.u, 0))
-        MF.deliveredD.Text = Math.Round(total_diss, Math.Max(-MF.u, 0))
+        MF.deliveredS.Text = Math.Round(total_s, Math.Max(-MF.u, 0))
+        MF.deliveredE.Text = Math.Round(total_e, Math.Max(-MF.u, 0))
+        MF.deliveredD.Text = Math.Round(total_d, Math.Max(-MF.u, 0))
     End Sub
     Public Sub CalculateReportedDose(ByRef MF As MainForm)
         Dim elements(MF.num_elems), params(5) As Double

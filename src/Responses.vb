@@ -3,7 +3,7 @@ Module Responses
     Sub Calculate(ByRef MF As MainForm)
 
         Dim adjusted(MF.num_elems) As Double
-        Dim b(5) As Double
+        Dim params(5) As Double
 
         Dim mult As Double = 1.0
         ' When the multiplier option is off, exponent -1 divides by the factor instead: reading
@@ -24,14 +24,14 @@ Module Responses
         MF.guessLabel.Text = variables(4).value(0)
 
         If MF.linearCheckBox.Checked Then
-            MF.alg.SDLinearAlgorithm(adjusted(0), b(0), MF.i_options(0), MF.doubleOptionVal.Text, MF.u)
-            MF.lShallowLabel.Text = b(1)
-            MF.lEyeLabel.Text = b(2)
-            MF.lDeepLabel.Text = b(3)
+            MF.alg.SDLinearAlgorithm(adjusted(0), params(0), MF.i_options(0), MF.doubleOptionVal.Text, MF.u)
+            MF.lShallowLabel.Text = params(1)
+            MF.lEyeLabel.Text = params(2)
+            MF.lDeepLabel.Text = params(3)
         End If
         MF.ResponsesResultsGroupBox.Visible = True
 
-        General.UpdateDetail(MF, adjusted, variables, b)
+        General.UpdateDetail(MF, adjusted, variables, params)
 
     End Sub
 
