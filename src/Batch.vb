@@ -76,9 +76,7 @@ Module Batch
         Dim linear_elements(5) As Double
         ' back keeps its default of 0 and corr_fac is set to 1, so without an accepted background
         ' dialog the correction leaves readings unchanged.
-        Dim back() As Double = Nothing
-        Dim corr_fac() As Double = Nothing
-        ReDim back(MF.num_elems), corr_fac(MF.num_elems)
+        Dim back(MF.num_elems), corr_fac(MF.num_elems) As Double
         For i As Integer = 0 To MF.num_elems - 1
             corr_fac(i) = 1
         Next
@@ -209,7 +207,7 @@ Module Batch
                 u_string = "rem"
             ElseIf MF.u = -5 Then
                 u_string = "Sv"
-            Else 'usvu
+            Else
                 ' Any u other than 0, -3 or -5 is labelled uSv.
                 u_string = "uSv"
             End If

@@ -159,8 +159,8 @@ Module General
 
         Dim k As New ElementArrayClass
         ReDim k.elements(len)
-        k.fileName = String.Copy(fileName)
-        k.header = String.Copy(tr.ReadLine.Split(",")(0))
+        k.fileName = fileName
+        k.header = tr.ReadLine.Split(",")(0)
 
         For i = 0 To len - 1
             Dim elements() As String = tr.ReadLine.Split(",")
@@ -173,7 +173,7 @@ Module General
             End If
 
             k.elements(i) = New ElementClass
-            k.elements(i).elementName = String.Copy(elements(0))
+            k.elements(i).elementName = elements(0)
 
             For j As Integer = 1 To MF.num_elems
                 ' Val yields 0 for text that is not a number. s, e and d use implicit conversion

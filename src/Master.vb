@@ -19,7 +19,7 @@ Module Master
 
         ' Any result other than OK ends the application.
         If ASF.DialogResult = DialogResult.OK Then
-            DLL_name = String.Copy(ASF.algName)
+            DLL_name = ASF.algName
         Else
             End
         End If
