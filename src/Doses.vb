@@ -22,7 +22,7 @@ Module Doses
                 ' decimals. With u = -3 the amount is scaled by 1000 and rounded to 5 decimals.
                 MF.calc_response(i).Text = Math.Round(Val(MF.calc_response(i).Text) + amount * 10 ^ (-MF.u) * MF.elementList.elements(inx).el(i + 1), 2 - MF.u)
             Next
-            MF.totalDoseTextBox.Text = Val(MF.totalDoseTextBox.Text) + amount
+            MF.totalDoseLabel.Text = Val(MF.totalDoseLabel.Text) + amount
         End If
         ' Both results are recomputed even when no element was selected.
         CalculateDeliveredDose(MF)
@@ -40,7 +40,7 @@ Module Doses
             For i As Integer = 0 To MF.num_elems - 1
                 MF.calc_response(i).Text = Math.Round(Val(MF.calc_response(i).Text) - amount * 10 ^ (-MF.u) * MF.elementList.elements(index2).el(i + 1), 2 - MF.u)
             Next
-            MF.totalDoseTextBox.Text = Val(MF.totalDoseTextBox.Text) - amount
+            MF.totalDoseLabel.Text = Val(MF.totalDoseLabel.Text) - amount
         End If
         If MF.enteredDosesListBox.Items.Count = 0 Then
             ' Clearing when the list is empty keeps the percent differences from dividing by a
@@ -101,7 +101,7 @@ Module Doses
         General.UpdateDetail(MF, elements, var, params)
     End Sub
     Public Sub Clear(ByRef MF As MainForm)
-        MF.totalDoseTextBox.Text = 0
+        MF.totalDoseLabel.Text = 0
         If Not MF.calc_response Is Nothing Then MF.calc_response.SetToString("0")
         MF.enteredDosesListBox.Items.Clear()
         MF.enteredNamesListBox.Items.Clear()

@@ -128,7 +128,7 @@ Partial Class MainForm
         Me.enteredNamesListBox = New System.Windows.Forms.ListBox()
         Me.clearDosesButton = New System.Windows.Forms.Button()
         Me.GroupBox10 = New System.Windows.Forms.GroupBox()
-        Me.totalDoseTextBox = New System.Windows.Forms.Label()
+        Me.totalDoseLabel = New System.Windows.Forms.Label()
         Me.changeResponseFileButton = New System.Windows.Forms.Button()
         Me.currentResponseFileLabel = New System.Windows.Forms.Label()
         Me.ElementListBox = New System.Windows.Forms.ListBox()
@@ -1339,7 +1339,7 @@ Partial Class MainForm
         '
         'GroupBox10
         '
-        Me.GroupBox10.Controls.Add(Me.totalDoseTextBox)
+        Me.GroupBox10.Controls.Add(Me.totalDoseLabel)
         Me.GroupBox10.Location = New System.Drawing.Point(654, 37)
         Me.GroupBox10.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.GroupBox10.Name = "GroupBox10"
@@ -1349,15 +1349,15 @@ Partial Class MainForm
         Me.GroupBox10.TabStop = False
         Me.GroupBox10.Text = "Total Shallow (mrem)"
         '
-        'totalDoseTextBox
+        'totalDoseLabel
         '
-        Me.totalDoseTextBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.totalDoseTextBox.Location = New System.Drawing.Point(39, 25)
-        Me.totalDoseTextBox.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.totalDoseTextBox.Name = "totalDoseTextBox"
-        Me.totalDoseTextBox.Size = New System.Drawing.Size(186, 34)
-        Me.totalDoseTextBox.TabIndex = 4
-        Me.totalDoseTextBox.Text = "0"
+        Me.totalDoseLabel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.totalDoseLabel.Location = New System.Drawing.Point(39, 25)
+        Me.totalDoseLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.totalDoseLabel.Name = "totalDoseLabel"
+        Me.totalDoseLabel.Size = New System.Drawing.Size(186, 34)
+        Me.totalDoseLabel.TabIndex = 4
+        Me.totalDoseLabel.Text = "0"
         '
         'changeResponseFileButton
         '
@@ -1596,7 +1596,7 @@ Partial Class MainForm
     Friend WithEvents responseFileDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents clearDosesButton As System.Windows.Forms.Button
     Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
-    Friend WithEvents totalDoseTextBox As System.Windows.Forms.Label
+    Friend WithEvents totalDoseLabel As System.Windows.Forms.Label
     Friend WithEvents amountToAddTextBox As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox

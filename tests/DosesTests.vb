@@ -9,13 +9,13 @@ Public Class DosesTests
             MF.addDoseButton.PerformClick()
             ' Cf-252 responds 1, 1, 1 and 0.5 per unit and delivers 1.5 of each dose.
             Assert.Equal({"10", "10", "10", "5"}, {MF.calc_response(0).Text, MF.calc_response(1).Text, MF.calc_response(2).Text, MF.calc_response(3).Text})
-            Assert.Equal({"10", "15", "15", "0 %"}, {MF.totalDoseTextBox.Text, MF.deliveredS.Text, MF.reportedS.Text, MF.diffS.Text})
+            Assert.Equal({"10", "15", "15", "0 %"}, {MF.totalDoseLabel.Text, MF.deliveredS.Text, MF.reportedS.Text, MF.diffS.Text})
             Assert.Equal({"100 keV", "1"}, {MF.reportedEnergy.Text, MF.reportedGuess.Text})
             Assert.Equal({"10", "-33.3 %"}, {MF.lReportedS.Text, MF.lDiffS.Text})
 
             MF.enteredNamesListBox.SelectedIndex = 0
             Doses.Subtract(MF)
-            Assert.Equal({"0", "0", "Label12"}, {MF.calc_response(3).Text, MF.totalDoseTextBox.Text, MF.deliveredS.Text})
+            Assert.Equal({"0", "0", "Label12"}, {MF.calc_response(3).Text, MF.totalDoseLabel.Text, MF.deliveredS.Text})
             Assert.Equal(0, MF.enteredDosesListBox.Items.Count)
         End Using
     End Sub
